@@ -37,9 +37,10 @@ Public Class frmGenXML
     Dim _SQLconnection As SqlConnection
     Public ReadOnly Property Connection() As SqlConnection
         Get
-            ' Each read returns a new, unopened connection. Every command built by CMD therefore
-            ' owns its own connection, and the caller must open and close it.
-            Return New System.Data.SqlClient.SqlConnection("Data Source=dbserver.example\sqlexpress;Initial Catalog=invoicedb2021;Integrated Security=True")
+            ' Each read returns a new, unopened connection on the settings' connection string. Every
+            ' command built by CMD therefore owns its own connection, and the caller must open and
+            ' close it.
+            Return New System.Data.SqlClient.SqlConnection(My.Settings.OnlineSzamlaSettings.connectionString)
         End Get
     End Property
 
@@ -125,6 +126,7 @@ Public Class frmGenXML
         selectStr = "Select id from szamla where csorszam = @csorszam"
         Dim sqlCmd As SqlCommand
         Dim pars() As SqlParameter
+        ds.Tables.Clear()
         sqlCmd = CMD(selectStr, CommandType.Text, Nothing)
 
         Try
@@ -190,8 +192,11 @@ Public Class frmGenXML
 
         End Try
 
-        ' The stored procedure must return three result sets in this order: header, lines, VAT
-        ' summary.
+        ShowInvoiceTables()
+    End Sub
+    Private Sub ShowInvoiceTables()
+        ' The stored procedure, the CSV and the XML file must give three tables in this order:
+        ' header, lines, VAT summary.
         dtSzamla = ds.Tables(0)
         dtTetel = ds.Tables(1)
         dtAfa = ds.Tables(2)
@@ -286,11 +291,46 @@ Public Class frmGenXML
         GeneralButton.Enabled = SzotarComboBox.Items.Count > 0
         GeneralButton.Enabled = True
     End Sub
+    ''' <summary>
+    ''' Reads the chosen CSV file: the three tables one after the other, each starting with its
+    ''' row of column names and ending at an empty line, fields separated by ";".
+    ''' </summary>
     Private Sub GetCSVInvoice()
-
+        Try
+            ds.Tables.Clear()
+            For Each block As String In System.Text.RegularExpressions.Regex.Split(File.ReadAllText(OpenFileDialog1.FileName).Trim, "\r?\n\s*\r?\n")
+                Dim table As DataTable = ds.Tables.Add()
+                Using parser As New FileIO.TextFieldParser(New StringReader(block))
+                    parser.SetDelimiters(";")
+                    For Each name As String In parser.ReadFields()
+                        table.Columns.Add(name)
+                    Next
+                    While Not parser.EndOfData
+                        table.Rows.Add(parser.ReadFields())
+                    End While
+                End Using
+            Next
+            ShowInvoiceTables()
+        Catch ex As Exception
+            MessageBox.Show("Message: " & ex.Message, "Exception Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
+    ''' <summary>Reads the chosen file as DataSet XML: header, lines and VAT summary.</summary>
     Private Sub GetXMLInvoice()
+        Try
+            ds.Tables.Clear()
+            ds.ReadXml(OpenFileDialog1.FileName)
+            ShowInvoiceTables()
+        Catch ex As Exception
+            MessageBox.Show("Message: " & ex.Message, "Exception Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 
+    Private Sub DataSourceComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DataSourceComboBox.SelectedIndexChanged
+        FileButton.Enabled = DataSourceComboBox.SelectedIndex >= InvoiceDataSourceType.CSV
+    End Sub
+    Private Sub FileButton_Click(sender As Object, e As EventArgs) Handles FileButton.Click
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then LoadFile(OpenFileDialog1.FileName)
     End Sub
 
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
@@ -577,7 +617,7 @@ Public Class frmGenXML
         ' element's attributes. For example, '<InvoiceData xmlns="x">' becomes "<InvoiceData>".
         XMLstring = XMLstring.Remove(XMLstring.IndexOf(" "), XMLstring.IndexOf(">") - XMLstring.IndexOf(" "))
 
-        Using connection As New SqlConnection("")
+        Using connection As SqlConnection = Connection
             connection.Open()
             Using command As New SqlCommand()
                 command.Connection = connection
