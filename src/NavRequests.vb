@@ -63,7 +63,6 @@ Public MustInherit Class NavRequest
     Public Overridable Function GenXML() As String
         Dim settings As AppSettings = My.Settings.OnlineSzamlaSettings
         Dim timestamp As Date = Utils.utcDate()
-        timestamp = timestamp.AddTicks(-(timestamp.Ticks Mod TimeSpan.TicksPerMillisecond))
         Dim requestId As String = "RID" + Guid.NewGuid.ToString("N").Substring(0, 27).ToUpper
         Dim signed As String = requestId + timestamp.ToString("yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture) + settings.signKey + SignatureTail()
         request.header = New BasicHeaderType With {.requestId = requestId, .timestamp = timestamp, .requestVersion = "3.0", .headerVersion = "1.0"}

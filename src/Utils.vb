@@ -61,8 +61,10 @@ Public Module Utils
         Return XDocument.Parse(xml).ToString
     End Function
 
+    ''' <summary>Now in UTC, to the millisecond as NAV's timestamps carry it.</summary>
     Public Function utcDate() As Date
-        Return Date.UtcNow
+        Dim now As Date = Date.UtcNow
+        Return now.AddTicks(-(now.Ticks Mod TimeSpan.TicksPerMillisecond))
     End Function
 
     ''' <summary>The object as UTF-8 XML, with its declaration.</summary>
@@ -84,7 +86,8 @@ Public Module Utils
     ''' and sets its ...Specified flag. With create, missing objects on the way are made. A step
     ''' may name a choice element (XmlElement name of Item or Items) instead of a property; a
     ''' choice's ...ElementName is set too. An array on the way gives its element of the step's
-    ''' type, appended where there is none. A null or DBNull value sets nothing.
+    ''' type, appended where there is none. A null or DBNull value, or one that does not convert,
+    ''' sets nothing.
     ''' </summary>
     Public Sub SetPropertyEx(ByVal target As Object, ByVal path As String, ByVal value As Object, ByVal create As Boolean)
         If value Is Nothing OrElse IsDBNull(value) Then Return
@@ -110,7 +113,14 @@ Public Module Utils
             End If
             If itemType Is Nothing Then itemType = If(prop.PropertyType.IsArray, prop.PropertyType.GetElementType, prop.PropertyType)
             If i = steps.Length - 1 Then
-                prop.SetValue(target, ConvertValue(value, If(prop.PropertyType.IsArray, prop.PropertyType, itemType)))
+                Dim converted As Object
+                Try
+                    converted = ConvertValue(value, If(prop.PropertyType.IsArray, prop.PropertyType, itemType))
+                Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is ArgumentException
+                    ' A value of the wrong form is left out, so that the schema check names it.
+                    Return
+                End Try
+                prop.SetValue(target, converted)
                 Dim specified As PropertyInfo = target.GetType.GetProperty(prop.Name + "Specified")
                 If specified IsNot Nothing Then specified.SetValue(target, True)
                 Return

@@ -617,7 +617,7 @@ Public Class frmGenXML
         ' element's attributes. For example, '<InvoiceData xmlns="x">' becomes "<InvoiceData>".
         XMLstring = XMLstring.Remove(XMLstring.IndexOf(" "), XMLstring.IndexOf(">") - XMLstring.IndexOf(" "))
 
-        Using connection As SqlConnection = Connection
+        Using connection As SqlConnection = Me.Connection
             connection.Open()
             Using command As New SqlCommand()
                 command.Connection = connection

@@ -1,24 +1,67 @@
-''' <summary>Generálás and Ellenőrzés: the invoice XML from the loaded tables and the dictionary.</summary>
+Imports System.Windows.Forms
+
+''' <summary>Generálás, Ellenőrzés and Tárolás: the invoice XML from the loaded tables and the dictionary.</summary>
 Public Class InvoiceXmlTests
-    Public Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-    Public Shared ReadOnly Xsd As String = Path.GetFullPath(Path.Combine(Root, "..", "shared", "nav-xsd", "invoiceData.xsd"))
-
-    Public Shared Function LoadInvoice() As DataSet
-        Dim ds As New DataSet
-        ds.ReadXml(Path.Combine(Root, "tests", "data", "invoice.xml"))
-        Return ds
-    End Function
-
-    Private Shared Function Generate(ds As DataSet, operation As ManageInvoiceOperationType) As String
-        Dim invoice As New InvoiceData
-        invoice.LoadInvoiceDictionary(Path.Combine(Root, "src", "XML", "szamla_dict.xml"))
-        Return invoice.CreateInvoiceXML(ds, operation)
+    Private Shared Function Generate(driver As FormDriver, Optional column As String = Nothing, Optional value As String = Nothing) As String
+        driver.LoadFile(3, "tests/data/invoice.xml")
+        If column IsNot Nothing Then driver.Grid(1).Rows(0)(column) = value
+        driver.Click("GeneralButton_Click")
+        Return driver.Text("RichTextBox2")
     End Function
 
     <Fact>
-    Public Sub TwoLinesTwoRatesValidate()
-        Dim xml As String = Generate(LoadInvoice(), ManageInvoiceOperationType.CREATE)
-        Console.WriteLine(xml)
-        Assert.Equal("XML OK", Utils.XsdXmlStringSchemaValidate(xml, Xsd))
+    Public Sub TwoLinesTwoRatesValidateAndEnableSend()
+        Using driver As New FormDriver
+            Dim xml As XDocument = XDocument.Parse(Generate(driver))
+            Assert.Equal(2, xml.Descendants.Count(Function(e) e.Name.LocalName = "line"))
+            Assert.Equal({"0.27", "0.05"}, xml.Descendants.Where(Function(e) e.Name.LocalName = "summaryByVatRate").Select(Function(e) e.Descendants.First(Function(v) v.Name.LocalName = "vatPercentage").Value))
+            Assert.Equal("NORMAL", xml.Descendants.First(Function(e) e.Name.LocalName = "invoiceCategory").Value)
+            driver.Click("Button3_Click")
+            Assert.Equal({"XML OK"}, driver.Messages)
+            Assert.True(driver.Control(Of Button)("KuldesButton").Enabled)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("SZ", "SZÁMLA", False)>
+    <InlineData("SS", "SZÁMLA", True)>
+    <InlineData("SZ", "MÓDOSÍTÓ SZÁMLA", True)>
+    Public Sub OnlyStornoAndModifyFillReferences(mkod As String, title As String, references As Boolean)
+        Using driver As New FormDriver
+            driver.LoadFile(3, "tests/data/invoice.xml")
+            driver.Grid(1).Rows(0)("mkod") = mkod
+            driver.Grid(1).Rows(0)("cszlatit") = title
+            driver.Click("GeneralButton_Click")
+            Dim xml As String = driver.Text("RichTextBox2")
+            Assert.Equal(references, xml.Contains("<originalInvoiceNumber>2021/000100</originalInvoiceNumber>"))
+            Assert.Equal(references, xml.Contains("<lineOperation>CREATE</lineOperation>"))
+            Assert.Equal("XML OK", Utils.XsdXmlStringSchemaValidate(xml, Utils.XSDFilePath))
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("dkelt", "2021.13.45", "invoiceIssueDate")>
+    <InlineData("csnev", "", "supplierName")>
+    Public Sub BrokenValueGoesToMessagesTab(column As String, value As String, element As String)
+        Using driver As New FormDriver
+            Generate(driver, column, value)
+            driver.Click("Button3_Click")
+            Assert.Same(driver.Control(Of TabPage)("TabPage3"), driver.Control(Of TabControl)("TabControl1").SelectedTab)
+            Assert.Contains(element, driver.Text("RichTextBox3"))
+            Assert.False(driver.Control(Of Button)("KuldesButton").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesFileUnderInvoiceNumber()
+        Using driver As New FormDriver
+            Dim xml As String = Generate(driver)
+            Dim folder As String = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString)
+            Directory.CreateDirectory(folder)
+            driver.OnDialog = Sub(dialog) dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+            driver.Control(Of SaveFileDialog)("SaveFileDialog1").InitialDirectory = folder
+            driver.Click("TarolButton_Click")
+            Assert.Equal(xml, File.ReadAllText(Path.Combine(folder, "2021_000123.XML")).TrimEnd)
+        End Using
     End Sub
 End Class
