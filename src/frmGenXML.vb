@@ -174,6 +174,7 @@ Public Class frmGenXML
             sqlCmd.Connection.Open()
 
             dataadapter.Fill(ds)
+            ShowInvoiceTables()
         Catch ex As Exception
             MessageBox.Show("Message: " & ex.Message & vbNewLine & _
                     "Error Source: " & ex.Source & vbNewLine & _
@@ -192,7 +193,6 @@ Public Class frmGenXML
 
         End Try
 
-        ShowInvoiceTables()
     End Sub
     Private Sub ShowInvoiceTables()
         ' The stored procedure, the CSV and the XML file must give three tables in this order:

@@ -18,8 +18,9 @@ Public Class SqlTests
         File.WriteAllText(config, File.ReadAllText(Path.Combine(FormDriver.Root, "src", "OnlineSzamla.config")).Replace("Password=Adatbazis123", "Password=rossz"))
         Using driver As New FormDriver(config)
             driver.Control(Of Windows.Forms.TextBox)("TextBox2").Text = "2021/000123"
-            Record.Exception(Sub() driver.Click("BeolvasButton_Click"))
+            driver.Click("BeolvasButton_Click")
             Assert.Contains("Login failed", driver.Messages.First)
+            Assert.Null(driver.Control(Of Windows.Forms.DataGridView)("DataGridView1").DataSource)
         End Using
     End Sub
 
