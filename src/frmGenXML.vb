@@ -192,7 +192,6 @@ Public Class frmGenXML
             End Try
 
         End Try
-
     End Sub
     Private Sub ShowInvoiceTables()
         ' The stored procedure, the CSV and the XML file must give three tables in this order:

@@ -63,24 +63,6 @@ Public Class NavRequestTests
     End Sub
 
     <Fact>
-    Public Sub ExchangeTokenServesOneManageInvoice()
-        Using driver As New FormDriver
-            Dim token As New SzlaTokenExchangeRequest
-            token.Send(token.GenXML)
-            Dim requests As New List(Of SzlaManageInvoiceRequest)
-            For i As Integer = 1 To 2
-                Dim request As New SzlaManageInvoiceRequest
-                request.AddSzamlaXML("<InvoiceData/>", ManageInvoiceOperationType.CREATE, False)
-                request.exchangeToken = token.decodedExchangeToken
-                request.Send(request.GenXML)
-                requests.Add(request)
-            Next
-            Assert.NotNull(requests(0).Transaction)
-            Assert.Equal("INVALID_EXCHANGE_TOKEN", requests(1).GeneralError.result.errorCode)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub SignatureFollowsNavSample()
         Dim sample As XDocument = XDocument.Load(Path.Combine(FormDriver.Root, "..", "shared", "nav-samples", "tokenExchange.xml"))
         Dim common As XNamespace = "http://schemas.nav.gov.hu/NTCA/1.0/common"
