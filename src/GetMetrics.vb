@@ -104,6 +104,8 @@ Public Class GetMetrics
                         Case Else
                             e.errorresponse = Utils.GenerateGeneralErrorXML(CType(wex.Response, Net.HttpWebResponse).StatusCode, wex.Message)
                     End Select
+                    ' Closing the error response releases its stream and the connection.
+                    wex.Response.Close()
 
 
                 Case Else

@@ -127,6 +127,7 @@ Public Class frmGenXML
         Dim sqlCmd As SqlCommand
         Dim pars() As SqlParameter
         ds.Tables.Clear()
+        m_id = 0
         sqlCmd = CMD(selectStr, CommandType.Text, Nothing)
 
         Try
@@ -146,7 +147,7 @@ Public Class frmGenXML
                     "Exception Information", _
                     MessageBoxButtons.OK, _
                     MessageBoxIcon.Error)
-
+            Return
         Finally
             Try
                 sqlCmd.Connection.Close()
@@ -156,7 +157,8 @@ Public Class frmGenXML
 
         End Try
         If m_id = 0 Then
-            m_id = 22
+            MessageBox.Show("Nincs ilyen számla: " & TextBox2.Text.Trim, "Exception Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
         End If
 
         ' ReDim sets the upper bound, so this creates two parameters at indexes 0 and 1.
@@ -203,12 +205,15 @@ Public Class frmGenXML
         DataGridView1.DataSource = ds.Tables(0)
         DataGridView2.DataSource = ds.Tables(1)
         DataGridView3.DataSource = ds.Tables(2)
-
+        GeneralButton.Enabled = SzotarComboBox.Items.Count > 0
     End Sub
     Private Sub GetVFPInvoice(csorszam As String)
         ' Data Source is the folder that holds the FoxPro tables named in the queries below.
         Dim connection As New System.Data.OleDb.OleDbConnection("Provider=VFPOLEDB;Data Source=" + datapath + ";")
         ds.Tables.Clear()
+        dtSzamla = New DataTable()
+        dtTetel = New DataTable()
+        dtAfa = New DataTable()
         Dim csorszam2 As String = csorszam
         Dim selectStr As String = String.Empty
 
@@ -288,7 +293,6 @@ Public Class frmGenXML
         DataGridView3.DataSource = dtAfa
 
         GeneralButton.Enabled = SzotarComboBox.Items.Count > 0
-        GeneralButton.Enabled = True
     End Sub
     ''' <summary>
     ''' Reads the chosen CSV file: the three tables one after the other, each starting with its
@@ -336,8 +340,7 @@ Public Class frmGenXML
         BeolvasButton.Enabled = Not String.IsNullOrEmpty(sender.text)
     End Sub
     Private Sub BeolvasButton_Click(sender As Object, e As EventArgs) Handles BeolvasButton.Click
-        GeneralButton.Enabled = SzotarComboBox.Items.Count > 0
-        GeneralButton.Enabled = True
+        GeneralButton.Enabled = False
         Select Case DataSourceComboBox.SelectedIndex
             Case 0
                 GetSQLInvoice()
@@ -373,6 +376,8 @@ Public Class frmGenXML
         currentszla.LoadInvoiceDictionary(_invoiceDefsPath + SzotarComboBox.Text + ".xml")
 
         RichTextBox2.Text = currentszla.CreateInvoiceXML(ds, operation)
+        ' Küldés sends the combo's operation, so it shows the one of the generated XML.
+        OperationComboBox.SelectedIndex = operation
         TarolButton.Enabled = True
         EllenorButton.Enabled = True
 
@@ -569,8 +574,8 @@ Public Class frmGenXML
                 sw = My.Computer.FileSystem.OpenTextFileWriter(My.Computer.FileSystem.SpecialDirectories.Temp + "\szamla.xml", False)
                 sw.WriteLine(Query.invoiceXML)
                 sw.Close()
+                myinvoicedata = Query.InvoiceData.invoiceDataResult
             End If
-            myinvoicedata = Query.InvoiceData.invoiceDataResult
             If myinvoicedata IsNot Nothing Then
 
                 ' Fills the grid with audit user, insert date, transaction ID and source name.
@@ -608,8 +613,9 @@ Public Class frmGenXML
                        Optional ByVal direction As String = "O")
         Dim requestid As String = Guid.NewGuid.ToString()
         Dim datestring As Date = Utils.utcDate
-        ' Drops everything up to and including the first "?>", which removes the XML declaration.
-        If Not XMLstring.IndexOf("?>") = 0 Then
+        ' Drops everything up to and including the first "?>", which removes the XML declaration
+        ' where there is one.
+        If Not XMLstring.IndexOf("?>") = -1 Then
             XMLstring = XMLstring.Substring(XMLstring.IndexOf("?>") + 2).Trim
         End If
         ' Removes the text from the first space up to the first ">", which strips the root

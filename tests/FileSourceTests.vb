@@ -9,6 +9,7 @@ Public Class FileSourceTests
             driver.LoadFile(source, file)
             Assert.Equal({1, 2, 2}, {driver.Grid(1).Rows.Count, driver.Grid(2).Rows.Count, driver.Grid(3).Rows.Count})
             Assert.Equal("Kenyér", driver.Grid(2).Rows(1)("linedescription"))
+            Assert.True(driver.Control(Of Windows.Forms.Button)("GeneralButton").Enabled)
             Assert.Empty(driver.Messages)
         End Using
     End Sub
@@ -22,6 +23,7 @@ Public Class FileSourceTests
             driver.LoadFile(2, headerOnly)
             Assert.Equal(2, driver.Messages.Count)
             Assert.Contains("nincs-ilyen.xml", driver.Messages(0))
+            Assert.False(driver.Control(Of Windows.Forms.Button)("GeneralButton").Enabled)
         End Using
     End Sub
 End Class

@@ -23,10 +23,10 @@ Public Class InvoiceXmlTests
     End Sub
 
     <Theory>
-    <InlineData("SZ", "SZÁMLA", False)>
-    <InlineData("SS", "SZÁMLA", True)>
-    <InlineData("SZ", "MÓDOSÍTÓ SZÁMLA", True)>
-    Public Sub OnlyStornoAndModifyFillReferences(mkod As String, title As String, references As Boolean)
+    <InlineData("SZ", "SZÁMLA", False, "CREATE")>
+    <InlineData("SS", "SZÁMLA", True, "STORNO")>
+    <InlineData("SZ", "MÓDOSÍTÓ SZÁMLA", True, "MODIFY")>
+    Public Sub OnlyStornoAndModifyFillReferences(mkod As String, title As String, references As Boolean, operation As String)
         Using driver As New FormDriver
             driver.LoadFile(3, "tests/data/invoice.xml")
             driver.Grid(1).Rows(0)("mkod") = mkod
@@ -36,6 +36,8 @@ Public Class InvoiceXmlTests
             Assert.Equal(references, xml.Contains("<originalInvoiceNumber>2021/000100</originalInvoiceNumber>"))
             Assert.Equal(references, xml.Contains("<lineOperation>CREATE</lineOperation>"))
             Assert.Equal("XML OK", Utils.XsdXmlStringSchemaValidate(xml, Utils.XSDFilePath))
+            ' Küldés sends the operation that the combo shows.
+            Assert.Equal(operation, driver.Control(Of ComboBox)("OperationComboBox").Text)
         End Using
     End Sub
 
