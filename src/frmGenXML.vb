@@ -471,12 +471,12 @@ Public Class frmGenXML
         Dim request As New SzlaManageInvoiceRequest()
         request.AddSzamlaXML(XMLString, operation, False)
         request.exchangeToken = exchangeToken
-        Dim responsestring As String = request.GenXML
+        Dim requeststring As String = request.GenXML
         ' Shows the outgoing request. The response goes to RichTextBox4, and the transaction ID
         ' goes to TextBox1 for the status query.
-        RichTextBox3.Text = Utils.PrettyXML(responsestring)
+        RichTextBox3.Text = Utils.PrettyXML(requeststring)
 
-        request.Send(responsestring)
+        request.Send(requeststring)
         If Not String.IsNullOrEmpty(request.response) Then
             Dim responsedoc As XDocument = XDocument.Parse(request.response)
             RichTextBox4.Text = responsedoc.ToString
@@ -495,11 +495,11 @@ Public Class frmGenXML
         Try
             Dim QueryStatus As New SzlaQueryTransactionStatus
             QueryStatus.SetTransactionID(tranzakcioID)
-            Dim responsestring As String = QueryStatus.GenXML
-            Dim xdoc As XDocument = XDocument.Parse(responsestring)
+            Dim requeststring As String = QueryStatus.GenXML
+            Dim xdoc As XDocument = XDocument.Parse(requeststring)
             RichTextBox3.Text = xdoc.ToString
 
-            QueryStatus.Send(responsestring)
+            QueryStatus.Send(requeststring)
             If Not String.IsNullOrEmpty(QueryStatus.response) Then
                 Dim responsedoc As XDocument = XDocument.Parse(QueryStatus.response)
                 RichTextBox4.Text = responsedoc.ToString
@@ -528,18 +528,18 @@ Public Class frmGenXML
 
     Private Function tokenExchange() As String
         Dim TokenexchangeRequest As New SzlaTokenExchangeRequest
-        Dim responsestring As String = TokenexchangeRequest.GenXML
-        Dim xdoc As XDocument = XDocument.Parse(responsestring)
+        Dim requeststring As String = TokenexchangeRequest.GenXML
+        Dim xdoc As XDocument = XDocument.Parse(requeststring)
         RichTextBox3.Text = xdoc.ToString
 
-        TokenexchangeRequest.Send(responsestring)
+        TokenexchangeRequest.Send(requeststring)
         If Not String.IsNullOrEmpty(TokenexchangeRequest.response) Then
             Dim responsedoc As XDocument = XDocument.Parse(TokenexchangeRequest.response)
             RichTextBox4.Text = responsedoc.ToString
 
             ' Shows the decoded token in the first grid, replacing the invoice header view.
-            Dim ds As CStringItem() = {New CStringItem(TokenexchangeRequest.decodedExchangeToken)}
-            DataGridView1.DataSource = ds
+            Dim rows As CStringItem() = {New CStringItem(TokenexchangeRequest.decodedExchangeToken)}
+            DataGridView1.DataSource = rows
             Return TokenexchangeRequest.decodedExchangeToken
         Else
             Dim Nicedoc As XDocument = XDocument.Parse(TokenexchangeRequest.errorresponse)
@@ -557,12 +557,12 @@ Public Class frmGenXML
         Utils.SetPropertyEx(Query, "invoiceNumberQuery.invoiceNumber", TextBox3.Text.Trim, True)
         Utils.SetPropertyEx(Query, "invoiceNumberQuery.invoiceDirection", invoicedirection, True)
 
-        Dim responsestring As String = Query.GenXML
-        Dim xdoc As XDocument = XDocument.Parse(responsestring)
+        Dim requeststring As String = Query.GenXML
+        Dim xdoc As XDocument = XDocument.Parse(requeststring)
         RichTextBox3.Text = xdoc.ToString
 
-        Query.Send(responsestring)
-        Query.Send(responsestring)
+        Query.Send(requeststring)
+        Query.Send(requeststring)
         If Not String.IsNullOrEmpty(Query.response) Then
             Dim responsedoc As XDocument = XDocument.Parse(Query.response)
             RichTextBox4.Text = responsedoc.ToString
@@ -579,10 +579,10 @@ Public Class frmGenXML
             If myinvoicedata IsNot Nothing Then
 
                 ' Fills the grid with audit user, insert date, transaction ID and source name.
-                Dim ds As CStringItem() = {New CStringItem(myinvoicedata.auditData.insCusUser), _
+                Dim rows As CStringItem() = {New CStringItem(myinvoicedata.auditData.insCusUser), _
                                            New CStringItem(myinvoicedata.auditData.insdate), New CStringItem(myinvoicedata.auditData.transactionId), _
                                            New CStringItem((System.Enum.GetName(GetType(SourceType), myinvoicedata.auditData.source)))}
-                DataGridView1.DataSource = ds
+                DataGridView1.DataSource = rows
             End If
 
         Else
@@ -612,7 +612,7 @@ Public Class frmGenXML
     Public Sub SaveXML(ByVal XMLstring As String, ByVal operation As String, Optional ByVal operationresult As String = Nothing, _
                        Optional ByVal direction As String = "O")
         Dim requestid As String = Guid.NewGuid.ToString()
-        Dim datestring As Date = Utils.utcDate
+        Dim timestamp As Date = Utils.utcDate
         ' Drops everything up to and including the first "?>", which removes the XML declaration
         ' where there is one.
         If Not XMLstring.IndexOf("?>") = -1 Then
@@ -630,7 +630,7 @@ Public Class frmGenXML
                 command.CommandText = "insertNAVXML"
                 command.Parameters.AddWithValue("@requestid", requestid)
                 command.Parameters.AddWithValue("@szamla_id", 0)
-                command.Parameters.AddWithValue("@dtu", datestring)
+                command.Parameters.AddWithValue("@dtu", timestamp)
                 command.Parameters.AddWithValue("@operation", operation)
                 ' A parameter whose value is Nothing is treated as not supplied. DBNull is passed
                 ' instead so the column is stored as SQL NULL.
@@ -651,8 +651,8 @@ Public Class frmGenXML
             newCmd.CommandType = CMDType
             newCmd.Connection = Connection
             If Not inPA Is Nothing Then
-                For Each ppp In inPA
-                    newCmd.Parameters.Add(ppp)
+                For Each parameter In inPA
+                    newCmd.Parameters.Add(parameter)
                 Next
             End If
             Return newCmd
