@@ -128,11 +128,10 @@ Public Class frmGenXML
         Dim pars() As SqlParameter
         ds.Tables.Clear()
         m_id = 0
-        sqlCmd = CMD(selectStr, CommandType.Text, Nothing)
 
         Try
             sqlCmd = CMD(selectStr, CommandType.Text, Nothing)
-            sqlCmd.Parameters.AddWithValue("@csorszam", TextBox2.Text.ToString.Trim)
+            sqlCmd.Parameters.AddWithValue("@csorszam", TextBox2.Text.Trim)
             sqlCmd.Connection.Open()
             If IsDBNull(sqlCmd.ExecuteScalar) Then
             Else
@@ -166,7 +165,7 @@ Public Class frmGenXML
         pars(0) = New SqlParameter("@id", SqlDbType.Int)
         pars(0).Value = m_id
         pars(1) = New SqlParameter("@szamlaszam", SqlDbType.VarChar)
-        pars(1).Value = TextBox2.Text.ToString.Trim
+        pars(1).Value = TextBox2.Text.Trim
 
 
         sqlCmd = CMD("get_invoice_datas", CommandType.StoredProcedure, pars)
@@ -214,7 +213,6 @@ Public Class frmGenXML
         dtSzamla = New DataTable()
         dtTetel = New DataTable()
         dtAfa = New DataTable()
-        Dim csorszam2 As String = csorszam
         Dim selectStr As String = String.Empty
 
         selectStr = "select szamla.*, sajat.* , "
@@ -238,7 +236,7 @@ Public Class frmGenXML
         selectStr += "  where szamla.csorszam = ?"
 
         Dim oleDbCommand As New System.Data.OleDb.OleDbCommand(selectStr, connection)
-        oleDbCommand.Parameters.AddWithValue("csorszam", csorszam2)
+        oleDbCommand.Parameters.AddWithValue("csorszam", csorszam)
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter(oleDbCommand)
         adapter.Fill(dtSzamla)
 
@@ -257,7 +255,7 @@ Public Class frmGenXML
         selectStr += "left join nav_unit on egyseg.nav_ertek = nav_unit.ertek "
         selectStr += "  where tetel.csorszam = ?"
         adapter.SelectCommand = New System.Data.OleDb.OleDbCommand(selectStr, connection)
-        adapter.SelectCommand.Parameters.AddWithValue("csorszam", csorszam2)
+        adapter.SelectCommand.Parameters.AddWithValue("csorszam", csorszam)
         adapter.Fill(dtTetel)
 
         ' meg kell feleltetni az ÁFA kulcsokat a NAV és az oprendszer által
@@ -280,7 +278,7 @@ Public Class frmGenXML
         selectStr += "  where tetel.csorszam = ?"
         selectStr += " GROUP BY tetel.csorszam, afakulcs.navid, afakulcs. kulcs, afakulcs.megnevezes "
         adapter.SelectCommand = New System.Data.OleDb.OleDbCommand(selectStr, connection)
-        adapter.SelectCommand.Parameters.AddWithValue("csorszam", csorszam2)
+        adapter.SelectCommand.Parameters.AddWithValue("csorszam", csorszam)
         adapter.Fill(dtAfa)
 
         ' Tables are added in the order the generator indexes them: header, lines, VAT summary.
@@ -491,7 +489,6 @@ Public Class frmGenXML
     End Sub
 
     Private Sub queryInvoiceStatus(tranzakcioID As String)
-        Dim result As New List(Of String)
         Try
             Dim QueryStatus As New SzlaQueryTransactionStatus
             QueryStatus.SetTransactionID(tranzakcioID)
@@ -551,11 +548,9 @@ Public Class frmGenXML
 
     Private Sub QueryInvoiceadata()
         Dim Query As New SzlaQueryInvoiceDataRequest
-        Dim invoicedirection As New InvoiceDirectionType
-        invoicedirection = InvoiceDirectionType.OUTBOUND
         ' The property is set by dotted path on the query's nested invoiceNumberQuery object.
         Utils.SetPropertyEx(Query, "invoiceNumberQuery.invoiceNumber", TextBox3.Text.Trim, True)
-        Utils.SetPropertyEx(Query, "invoiceNumberQuery.invoiceDirection", invoicedirection, True)
+        Utils.SetPropertyEx(Query, "invoiceNumberQuery.invoiceDirection", InvoiceDirectionType.OUTBOUND, True)
 
         Dim requeststring As String = Query.GenXML
         Dim xdoc As XDocument = XDocument.Parse(requeststring)
