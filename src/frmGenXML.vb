@@ -557,7 +557,6 @@ Public Class frmGenXML
         RichTextBox3.Text = xdoc.ToString
 
         Query.Send(requeststring)
-        Query.Send(requeststring)
         If Not String.IsNullOrEmpty(Query.response) Then
             Dim responsedoc As XDocument = XDocument.Parse(Query.response)
             RichTextBox4.Text = responsedoc.ToString
