@@ -340,11 +340,11 @@ Public Class frmGenXML
     Private Sub BeolvasButton_Click(sender As Object, e As EventArgs) Handles BeolvasButton.Click
         GeneralButton.Enabled = False
         Select Case DataSourceComboBox.SelectedIndex
-            Case 0
+            Case InvoiceDataSourceType.MSSQL
                 GetSQLInvoice()
-            Case 1
+            Case InvoiceDataSourceType.VFP
                 GetVFPInvoice(TextBox2.Text)
-            Case 2
+            Case InvoiceDataSourceType.CSV
                 GetCSVInvoice()
             Case Else
                 GetXMLInvoice()

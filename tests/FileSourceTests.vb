@@ -1,9 +1,9 @@
 ''' <summary>Beolvasás from a CSV or XML file.</summary>
 Public Class FileSourceTests
     <Theory>
-    <InlineData(2, "tests/data/invoice.csv")>
-    <InlineData(3, "tests/data/invoice.xml")>
-    Public Sub LoadsThreeTablesAloneOnEachRead(source As Integer, file As String)
+    <InlineData(frmGenXML.InvoiceDataSourceType.CSV, "tests/data/invoice.csv")>
+    <InlineData(frmGenXML.InvoiceDataSourceType.XML, "tests/data/invoice.xml")>
+    Public Sub LoadsThreeTablesAloneOnEachRead(source As frmGenXML.InvoiceDataSourceType, file As String)
         Using driver As New FormDriver
             driver.LoadFile(source, file)
             driver.LoadFile(source, file)
@@ -19,8 +19,8 @@ Public Class FileSourceTests
         Dim headerOnly As String = Path.GetTempFileName
         File.WriteAllLines(headerOnly, File.ReadAllLines(Path.Combine(FormDriver.Root, "tests", "data", "invoice.csv")).Take(2))
         Using driver As New FormDriver
-            driver.LoadFile(3, "nincs-ilyen.xml")
-            driver.LoadFile(2, headerOnly)
+            driver.LoadFile(frmGenXML.InvoiceDataSourceType.XML, "nincs-ilyen.xml")
+            driver.LoadFile(frmGenXML.InvoiceDataSourceType.CSV, headerOnly)
             Assert.Equal(2, driver.Messages.Count)
             Assert.Contains("nincs-ilyen.xml", driver.Messages(0))
             Assert.False(driver.Control(Of Windows.Forms.Button)("GeneralButton").Enabled)

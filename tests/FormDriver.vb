@@ -47,8 +47,8 @@ Public Class FormDriver
         GetType(frmGenXML).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, {Form, EventArgs.Empty})
     End Sub
 
-    ''' <summary>Beolvasás from a file source: 2 CSV, 3 XML.</summary>
-    Public Sub LoadFile(source As Integer, file As String, Optional invoiceNumber As String = "2021/000123")
+    ''' <summary>Beolvasás from a file source: CSV or XML.</summary>
+    Public Sub LoadFile(source As frmGenXML.InvoiceDataSourceType, file As String, Optional invoiceNumber As String = "2021/000123")
         Control(Of ComboBox)("DataSourceComboBox").SelectedIndex = source
         Control(Of OpenFileDialog)("OpenFileDialog1").FileName = file
         Control(Of TextBox)("TextBox2").Text = invoiceNumber

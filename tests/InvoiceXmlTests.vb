@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 ''' <summary>Generálás, Ellenőrzés and Tárolás: the invoice XML from the loaded tables and the dictionary.</summary>
 Public Class InvoiceXmlTests
     Private Shared Function Generate(driver As FormDriver, Optional column As String = Nothing, Optional value As String = Nothing) As String
-        driver.LoadFile(3, "tests/data/invoice.xml")
+        driver.LoadFile(frmGenXML.InvoiceDataSourceType.XML, "tests/data/invoice.xml")
         If column IsNot Nothing Then driver.Grid(1).Rows(0)(column) = value
         driver.Click("GeneralButton_Click")
         Return driver.Text("RichTextBox2")
@@ -28,7 +28,7 @@ Public Class InvoiceXmlTests
     <InlineData("SZ", "MÓDOSÍTÓ SZÁMLA", True, "MODIFY")>
     Public Sub OnlyStornoAndModifyFillReferences(mkod As String, title As String, references As Boolean, operation As String)
         Using driver As New FormDriver
-            driver.LoadFile(3, "tests/data/invoice.xml")
+            driver.LoadFile(frmGenXML.InvoiceDataSourceType.XML, "tests/data/invoice.xml")
             driver.Grid(1).Rows(0)("mkod") = mkod
             driver.Grid(1).Rows(0)("cszlatit") = title
             driver.Click("GeneralButton_Click")

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 ''' <summary>Küldés, Státusz and Lekérdezés through the NAV stand-in, and NAV's rules they rest on.</summary>
 Public Class NavRequestTests
     Private Shared Function SendInvoice(driver As FormDriver) As String
-        driver.LoadFile(3, "tests/data/invoice.xml")
+        driver.LoadFile(frmGenXML.InvoiceDataSourceType.XML, "tests/data/invoice.xml")
         driver.Click("GeneralButton_Click")
         driver.Click("Button1_Click")
         Return driver.Text("TextBox1")
