@@ -86,7 +86,7 @@ Public Class frmGenXML
         _invoiceDataSource = InvoiceDataSourceType.VFP
         ' Index 1 also works here without fillDatasSources, because the designer items list FoxPro
         ' second.
-        DataSourceComboBox.SelectedIndex = CInt(_invoiceDataSource)
+        DataSourceComboBox.SelectedIndex = _invoiceDataSource
     End Sub
 
     Private Sub frmGenXML_Load(sender As Object, e As EventArgs) Handles MyBase.Load
